@@ -57,7 +57,7 @@ Public Class Form1
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
-        Form3.Show()
+        Form6.Show()
         If ZhuCeBool = False Then
             JSQInt = JSQInt + 1
             If JSQInt >= 5 Then
@@ -127,7 +127,7 @@ Public Class Form1
             Else
                 ' A Q22 of "0" opens the draw window straight away at startup.
                 If odr("Q22") = "0" Then
-                    Form3.Show()
+                    Form6.Show()
                 End If
             End If
 

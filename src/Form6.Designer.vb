@@ -141,6 +141,7 @@ Partial Class Form6
         Me.Controls.Add(Me.L1)
         Me.Controls.Add(Me.PictureBox1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
         Me.Name = "Form6"
         Me.Text = "Form6"
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -25,6 +25,34 @@ Public Class Form6
         AddHandler Me.Load, AddressOf Form6_Load
     End Sub
 
+    Private Sub Form6_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Randomize() 'ShowJX的Rnd()每次启动都不同
+        Pzz = Image.FromFile(Application.StartupPath & "/images/zhuanpan.png")
+        PzzSave = New Bitmap(Pzz)
+        bmpsize = Math.Sqrt(Pzz.Width ^ 2 + Pzz.Height ^ 2) '对角线长,转到任何角度都放得下
+        bmp = New Bitmap(CInt(bmpsize), CInt(bmpsize))
+        gr = Graphics.FromImage(bmp)
+        po = New PointF((bmpsize - Pzz.Width) / 2, (bmpsize - Pzz.Height) / 2) '转盘在bmp中居中
+        pb = New Point(bmpsize / 2, bmpsize / 2)
+        gr.DrawImage(PzzSave, po.X, po.Y)
+        PictureBox1.Image = bmp
+    End Sub
+
+    '回车或空格开始抽奖,Esc退出,F2显示或隐藏奖品图片
+    Private Sub Form6_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+        Select Case e.KeyCode
+            Case Keys.Enter, Keys.Space
+                B1_Click(B1, EventArgs.Empty)
+            Case Keys.Escape
+                Me.Close()
+            Case Keys.F2
+                P2.Visible = Not P2.Visible
+            Case Else
+                Return
+        End Select
+        e.SuppressKeyPress = True
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Total travel is QuanShu*360 + (JJiaoDu - SJiaoDu), which is 1770 for B1's values from
         ' rest. Steps of ZhuanShu run to its last multiple below that, 1750. The step then becomes
