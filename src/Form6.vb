@@ -141,24 +141,27 @@ Public Class Form6
         cn = New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        cmd = New OleDbCommand("select * from jiangxiang order by Q8 asc", cn)
-        rd = cmd.ExecuteReader()
-        While rd.Read()
-            ' Each prize name is repeated Q5 times, so the uniform pick below is weighted by Q5. A
-            ' with 2 and B with 1 means A is drawn 2 times in 3.
-            For i = 1 To CInt(rd("Q5"))
-                JiangPinStr = JiangPinStr & rd("Q0") & "_"
-            Next
-        End While
+        Try
+            cmd = New OleDbCommand("select * from jiangxiang order by Q8 asc", cn)
+            rd = cmd.ExecuteReader()
+            While rd.Read()
+                ' Each prize name is repeated Q5 times, so the uniform pick below is weighted by Q5. A
+                ' with 2 and B with 1 means A is drawn 2 times in 3.
+                For i = 1 To CInt(rd("Q5"))
+                    JiangPinStr = JiangPinStr & rd("Q0") & "_"
+                Next
+            End While
 
-        rd.Close()
-        cn.Close()
+            rd.Close()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
 
         L1.Text = JiangPinStr
         ' Dropping the trailing "_" keeps Split from adding an empty entry. With no row where Q5 ≥
-        ' 1 the length is -1 and Left throws.
-        L2.Text = Strings.Left(JiangPinStr, Len(JiangPinStr) - 1)
+        ' 1 the string stays empty and nothing is drawn.
+        L2.Text = Strings.Left(JiangPinStr, Math.Max(Len(JiangPinStr) - 1, 0))
         JiangPinArr = Split(L2.Text, "_")
         aStr = JiangPinArr(Int(Rnd() * (UBound(JiangPinArr) + 1)))
         L3.Text = aStr
@@ -175,7 +178,7 @@ Public Class Form6
         rd = cmd.ExecuteReader
         Dim debug As String
         debug = 0
-        If (rd.Read) Then
+        If (rd.Read) AndAlso Not IsDBNull(rd(0)) Then
             debug = rd(0)
         End If
         rd.Close()

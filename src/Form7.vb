@@ -22,17 +22,21 @@ Public Class Form7
         cn = New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-
-        cmd = New OleDbCommand()
-        Dim Str As String
-        ' Only the row with q0 = 1 is updated. OleDb binds ? by position, not by name.
-        Str = "update qnbase set [q18]=? where [q0]=1"
-        cmd = New OleDbCommand(Str, cn)
-        cmd.Parameters.AddWithValue("?", T18a.Text)
-        cmd.ExecuteNonQuery()
-        MsgBox("恭喜您，修改密码成功。")
-
-        cn.Close()
+        Try
+            cmd = New OleDbCommand()
+            Dim Str As String
+            ' Only the row with q0 = 1 is updated, with a new random salt. OleDb binds ? by
+            ' position, not by name.
+            Dim salt(15) As Byte
+            Security.Cryptography.RandomNumberGenerator.Create().GetBytes(salt)
+            Str = "update qnbase set [q18]=? where [q0]=1"
+            cmd = New OleDbCommand(Str, cn)
+            cmd.Parameters.AddWithValue("?", HashMiMa(T18a.Text, Convert.ToBase64String(salt)))
+            cmd.ExecuteNonQuery()
+            MsgBox("恭喜您，修改密码成功。")
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
         Me.Close()
     End Sub
@@ -44,25 +48,40 @@ Public Class Form7
         cn = New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        ' An empty key needs its own query, because Q18=? with "" does not match a null Q18.
-        If (mKey = "") Then
-            cmd = New OleDbCommand("select * from qnbase where Q18 is null or Q18=''", cn)
-        Else
-            cmd = New OleDbCommand("select * from qnbase where Q18=?", cn)
-            cmd.Parameters.AddWithValue("?", mKey)
-        End If
-        Dim rd As OleDbDataReader
-        rd = cmd.ExecuteReader
-        ' Returns 0 when any qnbase row matches, 1 otherwise.
-        If (rd.Read) Then
-            mKey = 0
-        Else
-            mKey = 1
-        End If
-        rd.Close()
-        cn.Close()
+        Try
+            ' An empty key needs its own query, because an empty password is stored as it is and
+            ' may also be null.
+            If (mKey = "") Then
+                cmd = New OleDbCommand("select * from qnbase where Q18 is null or Q18=''", cn)
+            Else
+                cmd = New OleDbCommand("select * from qnbase where [q0]=1", cn)
+            End If
+            Dim rd As OleDbDataReader
+            rd = cmd.ExecuteReader
+            ' Returns 0 when the key matches the stored password, 1 otherwise.
+            If (rd.Read) AndAlso (mKey = "" OrElse HashMiMa(mKey, rd("Q18") & "") = rd("Q18") & "") Then
+                mKey = 0
+            Else
+                mKey = 1
+            End If
+            rd.Close()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
         Return mKey
+    End Function
+
+    ''' <summary>
+    ''' Q18 holds "salt:hash", both base64, the hash being PBKDF2-SHA256 of the password. The salt is
+    ''' the part of saltOrStored before ":". An empty password, or a stored value without a 24-character
+    ''' salt (a password saved before hashing), is returned as it is, so it still compares.
+    ''' </summary>
+    Public Function HashMiMa(ByVal mKey As String, ByVal saltOrStored As String) As String
+        Dim salt As String = Split(saltOrStored, ":")(0)
+        If (mKey = "" Or Len(salt) <> 24) Then Return mKey
+        Dim kdf As New Security.Cryptography.Rfc2898DeriveBytes(mKey, Convert.FromBase64String(salt), 100000, Security.Cryptography.HashAlgorithmName.SHA256)
+        Return salt & ":" & Convert.ToBase64String(kdf.GetBytes(32))
     End Function
 
     '连接数据库

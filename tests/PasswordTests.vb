@@ -15,16 +15,18 @@ Public Class PasswordTests
 
     <Fact>
     Public Sub MismatchedOrWrongOldPasswordWritesNothing()
+        Dim stored = Sql("select Q18 from qnbase where Q0=1")
         Assert.Equal({"两次输入的新密码不一致"}, ChangePassword("1", "abc", "abd"))
         Assert.Equal({"原密码错误"}, ChangePassword("2", "abc", "abc"))
-        Assert.Equal("1", Sql("select Q18 from qnbase where Q0=1"))
+        Assert.Equal(stored, Sql("select Q18 from qnbase where Q0=1"))
     End Sub
 
     <Fact>
     Public Sub RightOldPasswordStoresTheNewOne()
         Assert.Equal({"恭喜您，修改密码成功。"}, ChangePassword("1", "abc", "abc"))
-        Assert.Equal("abc", Sql("select Q18 from qnbase where Q0=1"))
+        Assert.DoesNotContain("abc", CStr(Sql("select Q18 from qnbase where Q0=1")))
         Assert.Null(Opened(Of Form7)())
         Assert.Equal({"原密码错误"}, ChangePassword("1", "x", "x"))
+        Assert.Equal({"恭喜您，修改密码成功。"}, ChangePassword("abc", "x", "x"))
     End Sub
 End Class
