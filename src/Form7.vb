@@ -59,7 +59,7 @@ Public Class Form7
             Dim rd As OleDbDataReader
             rd = cmd.ExecuteReader
             ' Returns 0 when the key matches the stored password, 1 otherwise.
-            If (rd.Read) AndAlso (mKey = "" OrElse HashMiMa(mKey, rd("Q18") & "") = rd("Q18") & "") Then
+            If (rd.Read) AndAlso HashMiMa(mKey, rd("Q18") & "") = rd("Q18") & "" Then
                 mKey = 0
             Else
                 mKey = 1
