@@ -69,12 +69,10 @@ Public Class Form6
         End If
 
         XJiaoDu = XJiaoDu + CInt(L1.Text)
-        Dim debug2 As Double '只是用来跟踪调试一下转盘转动的角度
-        debug2 = L1.Text
         ' RotateTransform adds to the transform already on gr, so each tick rotates by the step
         ' alone.
         gr.TranslateTransform(bmpsize / 2, bmpsize / 2) '把坐标中心点设在bmp中心
-        gr.RotateTransform(debug2) '旋转转盘
+        gr.RotateTransform(CInt(L1.Text)) '旋转转盘
         gr.TranslateTransform(-bmpsize / 2, -bmpsize / 2) '让坐标中心点重新归位
 
         gr.Clear(Color.Transparent)  '清空bmp为透明色
@@ -103,12 +101,8 @@ Public Class Form6
         L1.Text = 90
         ZiTing = 1
 
-        Dim ss As Double
-        Dim numd As Integer
         Dim o As New Random
-        numd = o.Next
-        ss = o.NextDouble
-        L1.Text = ss '改变转速
+        L1.Text = o.NextDouble '改变转速
         ShowJX()
     End Sub
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
@@ -118,10 +112,8 @@ Public Class Form6
             Timer2.Enabled = False '关闭定时器
             ZiTing = 50 '设置下次初始的旋转速度
         End If
-        Dim debug2 As Double '只是用来跟踪调试一下旋转的角度
-        debug2 = ZiTing
         gr.TranslateTransform(bmpsize / 2, bmpsize / 2) '把坐标中心点设在bmp中心
-        gr.RotateTransform(debug2) '旋转转盘
+        gr.RotateTransform(ZiTing) '旋转转盘
         gr.TranslateTransform(-bmpsize / 2, -bmpsize / 2) '让坐标中心点重新归位
 
         gr.Clear(Color.Transparent)  '清空bmp为透明色
