@@ -7,8 +7,8 @@ Public Class Form6
     Private gr As Graphics '一个画图的实例,你可以将它看成一个画布
     Private pb As Point  '转盘的中心点
     Private po As PointF 'bmp的原点偏移值
-    Private Pzz As Image '运行的转盘图像
-    Private PzzSave As Bitmap '不动的转盘
+    Private ZhuanPan As Image '运行的转盘图像
+    Private ZhuanPanSave As Bitmap '不动的转盘
     Private ZiTing As Integer  '当前旋转角度
 
     Private SJiaoDu As Double
@@ -18,7 +18,7 @@ Public Class Form6
     Private ZhuanShu As Integer
     Private JiangPinStr As String
     Private JiangPinArr() As Object
-    Private aStr As String
+    Private JiangPin As String
 
     Public Sub New()
         InitializeComponent()
@@ -27,14 +27,14 @@ Public Class Form6
 
     Private Sub Form6_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Randomize() 'ShowJX的Rnd()每次启动都不同
-        Pzz = Image.FromFile(Application.StartupPath & "/images/zhuanpan.png")
-        PzzSave = New Bitmap(Pzz)
-        bmpsize = Math.Sqrt(Pzz.Width ^ 2 + Pzz.Height ^ 2) '对角线长,转到任何角度都放得下
+        ZhuanPan = Image.FromFile(Application.StartupPath & "/images/zhuanpan.png")
+        ZhuanPanSave = New Bitmap(ZhuanPan)
+        bmpsize = Math.Sqrt(ZhuanPan.Width ^ 2 + ZhuanPan.Height ^ 2) '对角线长,转到任何角度都放得下
         bmp = New Bitmap(CInt(bmpsize), CInt(bmpsize))
         gr = Graphics.FromImage(bmp)
-        po = New PointF((bmpsize - Pzz.Width) / 2, (bmpsize - Pzz.Height) / 2) '转盘在bmp中居中
+        po = New PointF((bmpsize - ZhuanPan.Width) / 2, (bmpsize - ZhuanPan.Height) / 2) '转盘在bmp中居中
         pb = New Point(bmpsize / 2, bmpsize / 2)
-        gr.DrawImage(PzzSave, po.X, po.Y)
+        gr.DrawImage(ZhuanPanSave, po.X, po.Y)
         PictureBox1.Image = bmp
     End Sub
 
@@ -76,7 +76,7 @@ Public Class Form6
         gr.TranslateTransform(-bmpsize / 2, -bmpsize / 2) '让坐标中心点重新归位
 
         gr.Clear(Color.Transparent)  '清空bmp为透明色
-        gr.DrawImage(PzzSave, po.X, po.Y) '描一幅新的图在bmp上
+        gr.DrawImage(ZhuanPanSave, po.X, po.Y) '描一幅新的图在bmp上
         PictureBox1.Image = bmp  '显示新图像
 
         '转盘停止的时候,关闭定时器
@@ -117,7 +117,7 @@ Public Class Form6
         gr.TranslateTransform(-bmpsize / 2, -bmpsize / 2) '让坐标中心点重新归位
 
         gr.Clear(Color.Transparent)  '清空bmp为透明色
-        gr.DrawImage(PzzSave, po.X, po.Y) '描一幅新的图在bmp上
+        gr.DrawImage(ZhuanPanSave, po.X, po.Y) '描一幅新的图在bmp上
         PictureBox1.Image = bmp  '显示新图像
     End Sub
 
@@ -155,8 +155,8 @@ Public Class Form6
         ' 1 the string stays empty and nothing is drawn.
         L2.Text = Strings.Left(JiangPinStr, Math.Max(Len(JiangPinStr) - 1, 0))
         JiangPinArr = Split(L2.Text, "_")
-        aStr = JiangPinArr(Int(Rnd() * (UBound(JiangPinArr) + 1)))
-        L3.Text = aStr
+        JiangPin = JiangPinArr(Int(Rnd() * (UBound(JiangPinArr) + 1)))
+        L3.Text = JiangPin
     End Sub
 
     Public Function ZJS()
@@ -168,15 +168,15 @@ Public Class Form6
         cmd = New OleDbCommand("select sum(Q4) from jiangxiang", cn)
         Dim rd As OleDbDataReader
         rd = cmd.ExecuteReader
-        Dim debug As String
-        debug = 0
+        Dim JiangShu As String
+        JiangShu = 0
         If (rd.Read) AndAlso Not IsDBNull(rd(0)) Then
-            debug = rd(0)
+            JiangShu = rd(0)
         End If
         rd.Close()
         cn.Close()
         cn = Nothing
-        Return debug
+        Return JiangShu
     End Function
 
     '连接数据库
