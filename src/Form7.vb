@@ -23,14 +23,11 @@ Public Class Form7
         cn.ConnectionString = DB_CnStr()
         cn.Open()
         Try
-            cmd = New OleDbCommand()
-            Dim Str As String
             ' Only the row with q0 = 1 is updated, with a new random salt. OleDb binds ? by
             ' position, not by name.
             Dim salt(15) As Byte
             Security.Cryptography.RandomNumberGenerator.Create().GetBytes(salt)
-            Str = "update qnbase set [q18]=? where [q0]=1"
-            cmd = New OleDbCommand(Str, cn)
+            cmd = New OleDbCommand("update qnbase set [q18]=? where [q0]=1", cn)
             cmd.Parameters.AddWithValue("?", HashMiMa(T18a.Text, Convert.ToBase64String(salt)))
             cmd.ExecuteNonQuery()
             MsgBox("恭喜您，修改密码成功。")
